@@ -14,8 +14,8 @@ Public Class Email
             ' With no encoding given, UTF-8 is used for the body, headers and subject alike.
             If encoding Is Nothing Then encoding = System.Text.Encoding.UTF8
 
-            'отправляем письмо на smtp-20.1gb.ru на 25 порту
-            Dim smtpClient As SmtpClient = New SmtpClient("smtp-20.1gb.ru", 25)
+            'отправляем письмо на SMTP-сервер из настроек (SmtpHost, SmtpPort)
+            Dim smtpClient As SmtpClient = New SmtpClient(My.Settings.SmtpHost, My.Settings.SmtpPort)
             ' Настраиваем логин и пароль для авторизации на SMTP сервере
             smtpClient.Credentials = New Net.NetworkCredential("SMTP_USER", "SMTP_PASSWORD")
 

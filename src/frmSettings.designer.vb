@@ -184,6 +184,7 @@ Partial Class frmSettings
         Me.sbUpdate.DisplayMember = ""
         Me.sbUpdate.DropDownControlType = sNamespace.sSelectedBoxDropDownTypes.List
         Me.sbUpdate.ItemHeight = 13
+        Me.sbUpdate.Items.AddRange(New Object() {"При запуске", "Раз в день", "Никогда"})
         Me.sbUpdate.Location = New System.Drawing.Point(196, 235)
         Me.sbUpdate.Name = "sbUpdate"
         Me.sbUpdate.ReadOnly = True
