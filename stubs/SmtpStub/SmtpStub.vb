@@ -84,8 +84,6 @@ Public Class SmtpStub
                 Case "QUIT"
                     writer.WriteLine("221 Bye")
                     Return
-                Case "RSET", "NOOP"
-                    writer.WriteLine("250 OK")
                 Case Else
                     writer.WriteLine("502 Command not implemented")
             End Select

@@ -36,28 +36,26 @@ Public Class SettingsDialogTests
         End Using
     End Sub
 
+    ''' <summary>Shows a dialog, types minSize into its first size box and clicks the button that pick gives.</summary>
+    Private Function ShowTypeAndClick(minSize As Integer, pick As Func(Of frmSettings, ToolStripButton)) As DialogResult
+        Using form As New frmSettings
+            form.LoadParameters()
+            AddHandler form.Shown, Sub()
+                                       form.txtMinSize.Text = minSize.ToString()
+                                       pick(form).PerformClick()
+                                   End Sub
+            Return form.ShowDialog()
+        End Using
+    End Function
+
     <Fact>
     Public Sub OkSavesAndCloseSavesNothing()
         Dim saved = settings.MinFileSize + 1
-        Using form As New frmSettings
-            form.LoadParameters()
-            AddHandler form.Shown, Sub()
-                                       form.txtMinSize.Text = saved.ToString()
-                                       form.btnOK.PerformClick()
-                                   End Sub
-            Assert.Equal(DialogResult.OK, form.ShowDialog())
-        End Using
+        Assert.Equal(DialogResult.OK, ShowTypeAndClick(saved, Function(form) form.btnOK))
         settings.Reload()
         Assert.Equal(saved, settings.MinFileSize)
 
-        Using form As New frmSettings
-            form.LoadParameters()
-            AddHandler form.Shown, Sub()
-                                       form.txtMinSize.Text = (saved + 1).ToString()
-                                       form.btnExit.PerformClick()
-                                   End Sub
-            Assert.Equal(DialogResult.Cancel, form.ShowDialog())
-        End Using
+        Assert.Equal(DialogResult.Cancel, ShowTypeAndClick(saved + 1, Function(form) form.btnExit))
         settings.Reload()
         Assert.Equal(saved, settings.MinFileSize)
     End Sub
