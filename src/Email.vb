@@ -18,6 +18,8 @@ Public Class Email
             Dim smtpClient As SmtpClient = New SmtpClient(My.Settings.SmtpHost, My.Settings.SmtpPort)
             ' Настраиваем логин и пароль для авторизации на SMTP сервере
             smtpClient.Credentials = New Net.NetworkCredential("SMTP_USER", "SMTP_PASSWORD")
+            ' Логин, пароль и письмо идут только по зашифрованному соединению (STARTTLS)
+            smtpClient.EnableSsl = True
 
 
             ' Дадим себе имя
@@ -129,13 +131,20 @@ Public Class Email
         ' The upper bound is count - 1, so three paths give indices 0 to 2 and zero paths give an
         ' empty array.
         Dim masat(count - 1) As Attachment
-        For i = 0 To count - 1
-            ' The file is opened here, so a missing path throws to the caller rather than
-            ' returning False.
-            masat(i) = New Attachment(attachements(i))
-        Next
+        Try
+            For i = 0 To count - 1
+                ' The file is opened here, so a missing path throws to the caller rather than
+                ' returning False.
+                masat(i) = New Attachment(attachements(i))
+            Next
 
-        Return SendEmail(email, subject, body, masat, mascc, masBcc, encoding)
+            Return SendEmail(email, subject, body, masat, mascc, masBcc, encoding)
+        Finally
+            ' The files opened here are closed again: after a send, a failed send or a missing later path.
+            For Each att In masat
+                If att IsNot Nothing Then att.Dispose()
+            Next
+        End Try
     End Function
 
     Public Shared Function SendEmail(email As String, subject As String, body As String, attachements As Attachment) As Boolean

@@ -1,3 +1,4 @@
+Imports System.Net
 Imports System.Net.Mail
 Imports System.Text
 Imports System.Text.RegularExpressions
@@ -10,10 +11,13 @@ Public Class EmailTests
     Public Sub New()
         Global.Garvilix.My.Settings.SmtpHost = "127.0.0.1"
         Global.Garvilix.My.Settings.SmtpPort = server.Port
+        ' TLS is checked as usual, with the stand-in's own certificate taken as the server's.
+        ServicePointManager.ServerCertificateValidationCallback = Function(sender, certificate, chain, errors) certificate.GetCertHashString() = server.Certificate.GetCertHashString()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         server.Stop()
+        ServicePointManager.ServerCertificateValidationCallback = Nothing
     End Sub
 
     ''' <summary>The message text with its base64 parts and =XX runs decoded as UTF-8.</summary>
@@ -31,7 +35,10 @@ Public Class EmailTests
         Assert.True(Email.SendEmail("a@x.ru; b@y.ru,", "Тема письма", "Привет, мир", {file}))
 
         Dim message = server.Messages.Single()
+        Assert.True(message.Secure)
         Assert.Equal({"a@x.ru", "b@y.ru"}, message.Recipients)
+        ' The attachment's file is closed again.
+        IO.File.Open(file, FileMode.Open, FileAccess.ReadWrite, FileShare.None).Dispose()
         Dim text = Readable(message.Text)
         Assert.Contains("Тема письма", text)
         Assert.Contains("Привет, мир", text)
