@@ -6,7 +6,6 @@ Imports System.IO
 Imports System.Net
 Imports System.Net.Security
 Imports System.Net.Sockets
-Imports System.Security.Authentication
 Imports System.Security.Cryptography.X509Certificates
 Imports System.Text
 Imports System.Threading
@@ -54,8 +53,7 @@ Public Class SmtpStub
             Using client
                 Try
                     Serve(client.GetStream())
-                Catch ex As IOException ' the client left
-                Catch ex As AuthenticationException ' the client refused the certificate
+                Catch ex As IOException ' the client left, or refused the certificate
                 End Try
             End Using
         Loop
