@@ -35,17 +35,17 @@ Public Class Email
             ' Настраиваем заголовки письма
             oneEmail.From = fromAddr
 
-            For Each to1 In sendToAddr
+            For Each address In sendToAddr
                 ' Добавляем каждого получателя в письмо
-                oneEmail.To.Add(to1)
+                oneEmail.To.Add(address)
             Next
 
-            For Each to1 In CC
-                oneEmail.CC.Add(to1)
+            For Each address In CC
+                oneEmail.CC.Add(address)
             Next
 
-            For Each to1 In Bcc
-                oneEmail.Bcc.Add(to1)
+            For Each address In Bcc
+                oneEmail.Bcc.Add(address)
             Next
 
             'задаем кодировку письма
